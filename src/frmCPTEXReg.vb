@@ -19,6 +19,8 @@ Public Class frmCPTEXReg
         sFullPath = AppDomain.CurrentDomain.BaseDirectory
         'run HID program , it will make outputfile HardwareID.txt in sOutputFile
         Try
+            ' An older HardwareID.txt must not be shown as the ID of this run.
+            File.Delete(sOutputFile & "HardwareID.txt")
             ' The output path is quoted because My Documents may contain spaces. With Wait set to
             ' True, Shell blocks for up to 10000 ms and returns 0 if HID.exe ended in that time,
             ' otherwise its process ID.

@@ -16,9 +16,9 @@ Public Class HardwareIDTests
     End Sub
 
     <Fact>
-    Sub WithoutHIDBothErrorsShowAndTheBoxStaysEmpty()
+    Sub WithoutHIDBothErrorsShowAndAnOlderIDIsNotShown()
         Dim hid As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HID.exe")
-        File.Delete(idFile)
+        File.WriteAllText(idFile, "AAAA-BBBB-CCCC-DDDD-EEEE")
         File.Move(hid, hid & ".away")
         Try
             Using form As frmCPTEXReg = OpenForm()
