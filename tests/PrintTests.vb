@@ -16,7 +16,11 @@ Public Class PrintTests
         Assert.Empty(MessagesOf(print))
         For wait As Integer = 1 To 600
             For Each printed As String In If(Directory.Exists(pdfDir), Directory.GetFiles(pdfDir, "*.pdf"), {})
-                Dim pdf As String = File.ReadAllText(printed, Text.Encoding.GetEncoding("ISO-8859-1"))
+                Dim pdf As String = ""
+                Try
+                    pdf = File.ReadAllText(printed, Text.Encoding.GetEncoding("ISO-8859-1"))
+                Catch ex As IOException ' CUPS-PDF removes an old file of the same name before it writes the new one.
+                End Try
                 If File.GetLastWriteTime(printed) > started AndAlso pdf.Contains("%%EOF") Then Return pdf
             Next
             Threading.Thread.Sleep(100)
