@@ -64,7 +64,7 @@ Partial Class frmCPTEXReg
         Me.txtZoneIGetal = New System.Windows.Forms.TextBox()
         Me.txtZoneILetter = New System.Windows.Forms.TextBox()
         Me.rdbCollectif = New System.Windows.Forms.RadioButton()
-        Me.rdbInvidual = New System.Windows.Forms.RadioButton()
+        Me.rdbIndividual = New System.Windows.Forms.RadioButton()
         Me.grpBGGGMember.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -346,7 +346,7 @@ Partial Class frmCPTEXReg
         Me.grpBGGGMember.Controls.Add(Me.txtZoneIGetal)
         Me.grpBGGGMember.Controls.Add(Me.txtZoneILetter)
         Me.grpBGGGMember.Controls.Add(Me.rdbCollectif)
-        Me.grpBGGGMember.Controls.Add(Me.rdbInvidual)
+        Me.grpBGGGMember.Controls.Add(Me.rdbIndividual)
         Me.grpBGGGMember.Location = New System.Drawing.Point(178, 220)
         Me.grpBGGGMember.Name = "grpBGGGMember"
         Me.grpBGGGMember.Size = New System.Drawing.Size(457, 69)
@@ -431,16 +431,16 @@ Partial Class frmCPTEXReg
         Me.rdbCollectif.Text = "Collective with number"
         Me.rdbCollectif.UseVisualStyleBackColor = True
         '
-        'rdbInvidual
+        'rdbIndividual
         '
-        Me.rdbInvidual.AutoSize = True
-        Me.rdbInvidual.Location = New System.Drawing.Point(15, 20)
-        Me.rdbInvidual.Name = "rdbInvidual"
-        Me.rdbInvidual.Size = New System.Drawing.Size(130, 17)
-        Me.rdbInvidual.TabIndex = 0
-        Me.rdbInvidual.TabStop = True
-        Me.rdbInvidual.Text = "Individual with number"
-        Me.rdbInvidual.UseVisualStyleBackColor = True
+        Me.rdbIndividual.AutoSize = True
+        Me.rdbIndividual.Location = New System.Drawing.Point(15, 20)
+        Me.rdbIndividual.Name = "rdbIndividual"
+        Me.rdbIndividual.Size = New System.Drawing.Size(130, 17)
+        Me.rdbIndividual.TabIndex = 0
+        Me.rdbIndividual.TabStop = True
+        Me.rdbIndividual.Text = "Individual with number"
+        Me.rdbIndividual.UseVisualStyleBackColor = True
         '
         'frmCPTEXReg
         '
@@ -521,7 +521,7 @@ Partial Class frmCPTEXReg
     Friend WithEvents cboBGGGMember As System.Windows.Forms.ComboBox
     Friend WithEvents grpBGGGMember As System.Windows.Forms.GroupBox
     Friend WithEvents rdbCollectif As System.Windows.Forms.RadioButton
-    Friend WithEvents rdbInvidual As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbIndividual As System.Windows.Forms.RadioButton
     Friend WithEvents txtZoneCJaar As System.Windows.Forms.TextBox
     Friend WithEvents txtZoneC3Letters As System.Windows.Forms.TextBox
     Friend WithEvents txtZoneIJaar As System.Windows.Forms.TextBox

@@ -86,7 +86,7 @@ Public Class frmCPTEXReg
             ' user must switch to NO before sending.
             If cboBGGGMember.Text = "YES" Then
                 'Controle BGGGMEMBERID
-                If rdbInvidual.Checked = True _
+                If rdbIndividual.Checked = True _
                 Then
                     If txtZoneILetter.Text = "" Or txtZoneIGetal.Text = "" Or txtZoneIJaar.Text = "" Then
                         MessageBox.Show("Please fill in correct Individual BGGGMember ID!!")
@@ -115,7 +115,7 @@ Public Class frmCPTEXReg
             xMailBerichtCPTEX = xMailBerichtCPTEX & "BGGGMember: " & cboBGGGMember.Text & vbCrLf
 
             If cboBGGGMember.Text = "YES" Then
-                If rdbInvidual.Checked = True Then
+                If rdbIndividual.Checked = True Then
                     ' The parts are joined as the group box shows them, e.g. "A.12-I.05" for an
                     ' individual ID or "ABC-C.05" for a collective one.
                     xMailBerichtCPTEX = xMailBerichtCPTEX & "BGGGMemberID: " & txtZoneILetter.Text & "." & txtZoneIGetal.Text & "-I." & txtZoneIJaar.Text & vbCrLf
@@ -237,7 +237,7 @@ Public Class frmCPTEXReg
             grpBGGGMember.Visible = True
             ' Choosing YES always starts on Individual. Its CheckedChanged enables the matching
             ' boxes.
-            rdbInvidual.Checked = True
+            rdbIndividual.Checked = True
         End If
     End Sub
 
@@ -245,17 +245,17 @@ Public Class frmCPTEXReg
     ''' Shared by both radio buttons. It runs once for the button being cleared and once for the one
     ''' being set, and each part of the ID is enabled only for its own type.
     ''' </summary>
-    Private Sub rdbInvidualCollectief_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        rdbInvidual.CheckedChanged, rdbCollectif.CheckedChanged
+    Private Sub rdbIndividualCollectief_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        rdbIndividual.CheckedChanged, rdbCollectif.CheckedChanged
         txtZoneC3Letters.Enabled = rdbCollectif.Checked
         txtZoneCJaar.Enabled = rdbCollectif.Checked
         lblC1.Enabled = rdbCollectif.Checked
-        txtZoneILetter.Enabled = rdbInvidual.Checked
-        txtZoneIGetal.Enabled = rdbInvidual.Checked
-        txtZoneIJaar.Enabled = rdbInvidual.Checked
-        lblI1.Enabled = rdbInvidual.Checked
-        lblI2.Enabled = rdbInvidual.Checked
-        If rdbInvidual.Checked = True Then
+        txtZoneILetter.Enabled = rdbIndividual.Checked
+        txtZoneIGetal.Enabled = rdbIndividual.Checked
+        txtZoneIJaar.Enabled = rdbIndividual.Checked
+        lblI1.Enabled = rdbIndividual.Checked
+        lblI2.Enabled = rdbIndividual.Checked
+        If rdbIndividual.Checked = True Then
             txtZoneILetter.Focus()
         End If
         If rdbCollectif.Checked = True Then

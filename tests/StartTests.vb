@@ -21,7 +21,7 @@ Public Class MemberIDEntryTests
         Using form As frmCPTEXReg = OpenForm()
             form.cboBGGGMember.SelectedIndex = 0
             Assert.True(form.grpBGGGMember.Visible)
-            Assert.True(form.rdbInvidual.Checked)
+            Assert.True(form.rdbIndividual.Checked)
             Assert.True(form.txtZoneILetter.Enabled And form.txtZoneIGetal.Enabled And form.txtZoneIJaar.Enabled)
             Assert.False(form.txtZoneC3Letters.Enabled Or form.txtZoneCJaar.Enabled)
 
