@@ -29,7 +29,7 @@ Public Class frmCPTEXReg
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            'read textfile HardwareID.txt in sOutputFile to textvariable Hardware_ID
+            'read textfile HardwareID.txt in sOutputFile to textvariable HardwareID
             If File.Exists(sOutputFile & "HardwareID.txt") Then
                 txtFileHID = File.OpenText(sOutputFile & "HardwareID.txt")
                 ' Only the first line is used. An empty file yields Nothing, which leaves the
@@ -41,7 +41,7 @@ Public Class frmCPTEXReg
             End If
         End Try
 
-        ' Place textvariable Hardware_ID into textbox txtHardwareID
+        ' Place textvariable HardwareID into textbox txtHardwareID
         txtHardwareID.Text = HardwareID
 
     End Sub
